@@ -37,6 +37,7 @@ Public Class frmComprobacionesCaja
     End Sub
 
     Public Sub New()
+        mLista = New List(Of String)
         ObtenerDisco_Procesador(mDisco, mProcesador)
         SeleccionarBaseDatos()
         mConexionNet = New UtilidadesNet.ConexionNet(mConexion)
