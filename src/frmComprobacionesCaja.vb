@@ -62,7 +62,7 @@ Public Class frmComprobacionesCaja
     ''' </summary>
     Public Shared ReadOnly Property Instance(ByVal conexion As OleDb.OleDbConnection, ByVal disco As String, ByVal proc As String, ByVal tamaño As UtilidadesNet.RedimensionarNet, ByVal idiomaTrad As String, ByVal lista As List(Of String)) As frmComprobacionesCaja
         Get
-            If mInstancia Is Nothing Then
+            If mInstancia Is Nothing OrElse mInstancia.IsDisposed Then
                 mInstancia = New frmComprobacionesCaja(conexion, disco, proc, tamaño, idiomaTrad, lista)
             Else
                 mInstancia.Activate()
@@ -151,7 +151,8 @@ Public Class frmComprobacionesCaja
                 MessageBox.Show("No puedo leer el disco duradex: " + ex.Message)
             End Try
         Else
-
+            ' Without a client database the program cannot go on.
+            End
         End If
     End Sub
 

@@ -20,6 +20,16 @@ Public Class FormularioTests
                 If Not programa.HasExited Then programa.Kill()
             End Try
         End Using
+        ' Cancelling the dialog ends the program.
+        Using programa As Process = Process.Start("mono", """" & IO.Path.Combine(Carpeta, "ComprobacionesCaja.exe") & """")
+            Try
+                Xdotool("search --sync --name ""^Selecciona una Base de Datos de Clientes$"" windowfocus --sync %1 key Escape")
+                Assert.True(programa.WaitForExit(30000))
+                Assert.Equal(0, programa.ExitCode)
+            Finally
+                If Not programa.HasExited Then programa.Kill()
+            End Try
+        End Using
     End Sub
 
     Private Shared Function Xdotool(ByVal argumentos As String) As String
@@ -86,6 +96,9 @@ Public Class FormularioTests
         Dim formulario As Form = Abrir(Jet(CrearBase("clientes.sql", "")), "Es-Es")
         Salir(formulario)
         Assert.True(formulario.IsDisposed)
+        formulario = Abrir(Jet(CrearBase("clientes.sql", "")), "Es-Es")
+        ' The window's own close, not SALIR.
+        formulario.Close()
         Assert.NotSame(formulario, Abrir(Jet(CrearBase("clientes.sql", "")), "Es-Es"))
     End Sub
 
