@@ -6,31 +6,30 @@ Public Class FormularioTests
     Public Sub ArranqueLeeCajaYClientesYSalirCierra()
         CrearBase("caja.sql", "", IO.Path.Combine(Carpeta, "CAJA.MDB"))
         Dim clientes As String = CrearBase("clientes.sql", "")
-        Using programa As Process = Process.Start("mono", """" & IO.Path.Combine(Carpeta, "ComprobacionesCaja.exe") & """")
-            Try
-                Xdotool("search --sync --name ""^Selecciona una Base de Datos de Clientes$""")
-                Xdotool("type --delay 20 """ & clientes & """")
-                Xdotool("key Return")
-                Dim ventana As String = Xdotool("search --sync --name ""^Comprobaciones de Caja$""").Split(ControlChars.Lf)(0)
-                ' SALIR spans the foot of the form.
-                Xdotool("mousemove --window " & ventana & " 400 " & (Screen.PrimaryScreen.WorkingArea.Height * 0.9).ToString("0") & " click 1")
-                Assert.True(programa.WaitForExit(30000))
-                Assert.Equal(0, programa.ExitCode)
-            Finally
-                If Not programa.HasExited Then programa.Kill()
-            End Try
-        End Using
+        Assert.Equal(0, Arrancar(Sub()
+                                     Xdotool("search --sync --name ""^Selecciona una Base de Datos de Clientes$""")
+                                     Xdotool("type --delay 20 """ & clientes & """")
+                                     Xdotool("key Return")
+                                     Dim ventana As String = Xdotool("search --sync --name ""^Comprobaciones de Caja$""").Split(ControlChars.Lf)(0)
+                                     ' SALIR spans the foot of the form.
+                                     Xdotool("mousemove --window " & ventana & " 400 " & (Screen.PrimaryScreen.WorkingArea.Height * 0.9).ToString("0") & " click 1")
+                                 End Sub))
         ' Cancelling the dialog ends the program.
+        Assert.Equal(0, Arrancar(Sub() Xdotool("search --sync --name ""^Selecciona una Base de Datos de Clientes$"" windowfocus --sync %1 key Escape")))
+    End Sub
+
+    ' Starts the exe, takes the steps and returns its exit code.
+    Private Shared Function Arrancar(ByVal pasos As Action) As Integer
         Using programa As Process = Process.Start("mono", """" & IO.Path.Combine(Carpeta, "ComprobacionesCaja.exe") & """")
             Try
-                Xdotool("search --sync --name ""^Selecciona una Base de Datos de Clientes$"" windowfocus --sync %1 key Escape")
+                pasos()
                 Assert.True(programa.WaitForExit(30000))
-                Assert.Equal(0, programa.ExitCode)
+                Return programa.ExitCode
             Finally
                 If Not programa.HasExited Then programa.Kill()
             End Try
         End Using
-    End Sub
+    End Function
 
     Private Shared Function Xdotool(ByVal argumentos As String) As String
         Dim inicio As New ProcessStartInfo("xdotool", argumentos) With {.UseShellExecute = False, .RedirectStandardOutput = True}
