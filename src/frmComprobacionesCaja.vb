@@ -47,11 +47,11 @@ Public Class frmComprobacionesCaja
         AbroConexionInformes()
         mNombreBD = obtenerNombreBD()
         mIdiomaTrad = "Es-Es"
-        Dim mRead As DataTableReader
-        mRead = mConexionNet.ConsultaBD_DataTableReader("Select idioma_trad From Clientes")
+        Dim reader As DataTableReader
+        reader = mConexionNet.ConsultaBD_DataTableReader("Select idioma_trad From Clientes")
         ' Only the first Clientes row counts. A null keeps "Es-Es".
-        If mRead.Read Then
-            mIdiomaTrad = IIf(IsDBNull(mRead("idioma_trad")), "Es-Es", mRead("idioma_trad"))
+        If reader.Read Then
+            mIdiomaTrad = IIf(IsDBNull(reader("idioma_trad")), "Es-Es", reader("idioma_trad"))
         End If
         lanzarPrincipal()
     End Sub
@@ -157,15 +157,15 @@ Public Class frmComprobacionesCaja
     End Sub
 
     Public Function obtenerNombreBD() As String
-        Dim cadDatabaseCad As String = ""
+        Dim nombreBD As String = ""
         ' The file name is cut at its first dot, so "D:\Datos\Tienda.v2.mdb" gives "Tienda".
         ' Connection strings built in this class contain "OLEDB", so for them mConexion.Database
         ' replaces it. The result is upper-cased.
-        cadDatabaseCad = Split(System.IO.Path.GetFileName(mConexion.DataSource), ".")(0)
+        nombreBD = Split(System.IO.Path.GetFileName(mConexion.DataSource), ".")(0)
         If LCase(mConexionNet._conexion.ConnectionString).Contains("access") = True Or LCase(mConexionNet._conexion.ConnectionString).Contains("oledb") = True Then
-            cadDatabaseCad = mConexion.Database
+            nombreBD = mConexion.Database
         End If
-        Return UCase(cadDatabaseCad)
+        Return UCase(nombreBD)
     End Function
 
     Private Sub cmd_Salir_Click(sender As Object, e As EventArgs) Handles cmd_Salir.Click
